@@ -78,11 +78,12 @@ Public Class ContentDatabase
                                                      "Create new database file?", _
                                                      "Fatal Termination Error - Deserialization Database Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             If (yn = Windows.Forms.DialogResult.Yes) Then
+                File.Delete(directoryPath & fileName)
                 MessageBox.Show("The previous Study Cardz directory and database have successfully been erased." & vbNewLine & vbNewLine & _
                                 "Please restart the program.", "Study Cardz Database Reformat", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
-            ' True is returned whichever button was pressed. Yes only shows a message here.
+            ' True is returned whichever button was pressed. Yes deletes the database file first.
             Return True
         End Try
     End Function

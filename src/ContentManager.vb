@@ -375,8 +375,8 @@ Public Class ContentManager
             addCard_Action(sender, e)
             Exit Sub
         End If
-        ' Counts the cards of the first deck, not of the selected one.
-        Dim cardCount As Integer = allDecks(0).deckCards.Count
+        ' Counts the cards of the selected subject.
+        Dim cardCount As Integer = allDecks(subjectListBox.SelectedIndex).deckCards.Count
 
         ' Adding is allowed while there are 4 or fewer cards, so the deck stops at 5. Example: 4
         ' cards allows a 5th; 5 cards shows the trial message.
@@ -763,9 +763,8 @@ Public Class ContentManager
                     End If
                 End If
                 Dim testForm As StudyTest = New StudyTest() 'create a new testForm instance
-                ' The first deck is passed whatever subject is selected, together with the values
-                ' cached at load.
-                testForm.setDeck(allDecks(0), currentProductNumber, currentRegistrationKey) 'pass the current subject deck to the testForm object
+                ' The selected subject's deck is passed, together with the values cached at load.
+                testForm.setDeck(allDecks(subjectListBox.SelectedIndex), currentProductNumber, currentRegistrationKey) 'pass the current subject deck to the testForm object
                 ' The form is hidden and disabled rather than closed, so FormClosing and its save
                 ' prompt do not run when the test starts.
                 Me.Visible = False 'make the form not visible
@@ -797,11 +796,9 @@ Public Class ContentManager
         ' other exception from the save propagates to the caller.
         Dim currentException As New NullReferenceException
         Try
-            ' With no subjects, nothing is written, yet the success message still appears and
-            ' newSave is cleared.
-            If allDecks.Count > 0 Then 'if allDecks exists and there is one or more deck instances, then...
-                contentDatabase.saveCurrentDeckSettings(allDecks) 'save!
-            End If
+            ' With no subjects, the empty list is written. True means the failure was already
+            ' shown, so the success message is skipped and newSave stays True.
+            If contentDatabase.saveCurrentDeckSettings(allDecks) Then Exit Sub 'save!
             contentManagerStatusLabel.Text = "Current content successfully saved."
             MessageBox.Show("Current information saved.", "Save Successful", _
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -949,8 +946,8 @@ Public Class ContentManager
             ' always closes after the prompt.
             saveResponse = MessageBox.Show("Save current content data before closing?", "Save Study Cardz Database", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
             If saveResponse = Windows.Forms.DialogResult.Yes Then
-                ' Nothing is written when no subjects remain. This method does not clear newSave.
-                If allDecks.Count > 0 Then contentDatabase.saveCurrentDeckSettings(allDecks) 'save!
+                ' The empty list is written when no subjects remain. This method does not clear newSave.
+                contentDatabase.saveCurrentDeckSettings(allDecks) 'save!
             End If
         End If
         If My.Computer.FileSystem.FileExists(DATABASE_PATH & DATABASE_FILE) Then

@@ -16,7 +16,7 @@ Public Class Deck
 
     Public Sub New(ByVal name As String, ByVal _cards As List(Of Card))
         _deckName = name
-        _deckCards = New List(Of Card)
+        _deckCards = _cards
     End Sub
 
     Public Property deckName() As String

@@ -310,7 +310,7 @@ Public Class StudyTest
     End Sub
 
     ''' <summary>
-    ''' Closes this form directly, without the ContentManager steps that quitItem performs.
+    ''' Returns to the ContentManager through quitItem.
     ''' </summary>
     Private Sub Player_MediaError(ByVal pMediaObject As Object) Handles Player.MediaError
         'if an error was encountered while loading the associating sound
@@ -318,7 +318,7 @@ Public Class StudyTest
         'the file
 
         MessageBox.Show("Unable to play audio file.", "Audio Player Error")
-        Me.Close()
+        quitItem()
     End Sub
     'procedure to handle what occurs next
     Private Sub nextItem()
@@ -415,7 +415,7 @@ Public Class StudyTest
                     Else
                         cardText = "(Sound)"
                         ' Setting URL loads the file. A load failure raises Player.MediaError,
-                        ' which closes this form.
+                        ' which returns to the ContentManager.
                         Player.URL = controlCodeData
                         Player.controls.play()
 
