@@ -370,7 +370,7 @@ Public Class ContentManager
     '*******************************************************************************/
     Private Sub addCardButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addCardButton.Click
         ' With no subject, addCard_Action shows the warning for a missing selection, and
-        ' allDecks(0) below is never reached.
+        ' the lookup below is never reached.
         If allDecks.Count = 0 Then 'no subject yet, let addCard_Action show its warning
             addCard_Action(sender, e)
             Exit Sub

@@ -72,12 +72,6 @@ Public Class ContentManagerTests
                End Sub)
     End Sub
 
-    Private Shared Sub Fill(ByVal editor As CardEditorDialog, ByVal question As String, ByVal answer As String)
-        editor.cardQuestion = question
-        editor.cardAnswer = answer
-        editor.okButton.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub AddCard_NeedsSubject_AndTrialAllowsFive()
         Ui.Run(Sub(ui)
@@ -88,7 +82,7 @@ Public Class ContentManagerTests
                    cm.addSubjectButton.PerformClick()
                    For i = 1 To 5
                        Dim n = i
-                       ui.Handle(Of CardEditorDialog)(Sub(d) Fill(d, "q" & n, "a" & n))
+                       ui.Handle(Of CardEditorDialog)(Sub(d) Ui.Fill(d, "q" & n, "a" & n))
                        If i = 1 Then cm.menuCardAdd.PerformClick() Else cm.addCardButton.PerformClick()
                    Next
                    Assert.Equal({"q1", "q2", "q3", "q4", "q5"}, cm.allDecks(0).deckCards.Select(Function(c) c.question))
@@ -147,7 +141,7 @@ Public Class ContentManagerTests
                    Dim before As String = Nothing
                    ui.Handle(Of CardEditorDialog)(Sub(d)
                                                       before = d.cardQuestion & "=" & d.cardAnswer
-                                                      Fill(d, "3+3", "6")
+                                                      Ui.Fill(d, "3+3", "6")
                                                   End Sub)
                    cm.editCardButton.PerformClick()
                    Assert.Equal("1+1=2", before)
@@ -201,7 +195,7 @@ Public Class ContentManagerTests
                    Dim cm = ui.Start()
                    ui.Reply("=Math")
                    cm.addSubjectButton.PerformClick()
-                   ui.Handle(Of CardEditorDialog)(Sub(d) Fill(d, "1+1", "2"))
+                   ui.Handle(Of CardEditorDialog)(Sub(d) Ui.Fill(d, "1+1", "2"))
                    cm.addCardButton.PerformClick()
                    cm.saveButton.PerformClick()
                    Assert.Equal("Save Successful", ui.Shown.Last())
@@ -263,12 +257,7 @@ Public Class ContentManagerTests
                    cm.menuHelpInstructions.PerformClick()
                    cm.menuHelpSubject.PerformClick()
                    cm.menuHelpCard.PerformClick()
-                   Dim about As String = Nothing
-                   ui.Handle(Of AboutBox)(Sub(box)
-                                              about = box.psnCalcLabel.Text & " " & box.regCalcLabel.Text
-                                              box.aboutOKButton.PerformClick()
-                                          End Sub)
-                   cm.menuHelpAbout.PerformClick()
+                   Dim about = ui.About(cm.menuHelpAbout)
                    Assert.Equal({TRIAL, "Help Menu - Instructions", "Help Menu - Subject", "Help Menu - Card", "Study Cardz - Bluefin Learning Works"}, ui.Shown)
                    Assert.Equal("08642 TRIAL VERSION", about)
                End Sub)

@@ -20,10 +20,7 @@ Public Class StudyTestTests
                    cm.addSubjectButton.PerformClick()
                    cm.menuFileStart.PerformClick()
                    Assert.Empty(Application.OpenForms.OfType(Of StudyTest)())
-                   ui.Handle(Of CardEditorDialog)(Sub(d)
-                                                      d.cardQuestion = "q"
-                                                      d.okButton.PerformClick()
-                                                  End Sub)
+                   ui.Handle(Of CardEditorDialog)(Sub(d) Ui.Fill(d, "q", "a"))
                    cm.addCardButton.PerformClick()
                    ui.Reply("Yes", "OK")
                    cm.beginButton.PerformClick()
@@ -167,12 +164,7 @@ Public Class StudyTestTests
                    test.stHelpInstructions.PerformClick()
                    test.stHelpImage.PerformClick()
                    test.stHelpSound.PerformClick()
-                   Dim about As String = Nothing
-                   ui.Handle(Of AboutBox)(Sub(box)
-                                              about = box.psnCalcLabel.Text & " " & box.regCalcLabel.Text
-                                              box.aboutOKButton.PerformClick()
-                                          End Sub)
-                   test.stHelpAbout.PerformClick()
+                   Dim about = ui.About(test.stHelpAbout)
                    Assert.Equal({"Study Cardz Test - Instructions", "Study Cardz Test - Images", "Study Cardz Test - Sounds", "Study Cardz - Bluefin Learning Works"}, ui.Shown.Skip(2))
                    Assert.Equal("08642 TRIAL VERSION", about)
                End Sub)

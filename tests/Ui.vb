@@ -89,6 +89,25 @@ Public NotInheritable Class Ui
         answers.Enqueue(Sub(f) answer(DirectCast(f, T)))
     End Sub
 
+    Public Shared Sub Fill(ByVal editor As CardEditorDialog, ByVal question As String, ByVal answer As String)
+        editor.cardQuestion = question
+        editor.cardAnswer = answer
+        editor.okButton.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the About box with this menu item and returns its product number and key.
+    ''' </summary>
+    Public Function About(ByVal item As ToolStripMenuItem) As String
+        Dim text As String = Nothing
+        Handle(Of AboutBox)(Sub(box)
+                                text = box.psnCalcLabel.Text & " " & box.regCalcLabel.Text
+                                box.aboutOKButton.PerformClick()
+                            End Sub)
+        item.PerformClick()
+        Return text
+    End Function
+
     Public Shared Sub Press(ByVal f As Form, ByVal text As String)
         f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
     End Sub
