@@ -20,10 +20,7 @@ Public Class RulesTests
     Public Sub WriteCard_WrapsWholeWordsUnderSixtyCharacters()
         Ui.Run(Sub(ui)
                    Dim words = Enumerable.Range(10, 30).Select(Function(i) "word" & i).ToArray()
-                   Ui.SaveDatabase(Ui.Deck("Long", String.Join(" ", words), "a"))
-                   Dim cm = ui.Start()
-                   cm.beginButton.PerformClick()
-                   Dim test = Ui.Study()
+                   Dim test = ui.Begin(Ui.Deck("Long", String.Join(" ", words), "a"))
                    test.stNextButton.PerformClick()
                    Dim lines = Ui.CardLines(test).Skip(1).Where(Function(l) Not String.IsNullOrEmpty(l)).ToArray()
                    Assert.Equal(4, lines.Length)
@@ -50,10 +47,7 @@ Public Class RulesTests
     <Fact>
     Public Sub CardCodes_WithMissingFilesOrBadForm_GiveTheirMessages()
         Ui.Run(Sub(ui)
-                   Ui.SaveDatabase(Ui.Deck("Codes", "{$I/none.bmp", "a", "{$S/none.wav", "a", "{$B/none.bmp&&&/none.wav", "a", "{$Bno-separator", "a", "ab", "a"))
-                   Dim cm = ui.Start()
-                   cm.beginButton.PerformClick()
-                   Dim test = Ui.Study()
+                   Dim test = ui.Begin(Ui.Deck("Codes", "{$I/none.bmp", "a", "{$S/none.wav", "a", "{$B/none.bmp&&&/none.wav", "a", "{$Bno-separator", "a", "ab", "a"))
                    For i = 1 To 9
                        test.stNextButton.PerformClick()
                    Next

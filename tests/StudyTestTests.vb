@@ -4,13 +4,6 @@
 Public Class StudyTestTests
     Const TRIAL As String = "Study Cardz Trial Version"
 
-    Private Shared Function Begin(ByVal ui As Ui, ByVal ParamArray decks() As Deck) As StudyTest
-        Ui.SaveDatabase(decks)
-        Dim cm = ui.Start()
-        cm.beginButton.PerformClick()
-        Return Ui.Study()
-    End Function
-
     <Fact>
     Public Sub BeginTest_ChecksSubjectAndCards_OffersSave_AndHidesManager()
         Ui.Run(Sub(ui)
@@ -36,7 +29,7 @@ Public Class StudyTestTests
     <Fact>
     Public Sub Next_ShowsQuestionThenAnswer_CardByCard()
         Ui.Run(Sub(ui)
-                   Dim test = Begin(ui, Ui.Deck("Math", "1+1", "2", "2+2", "4"))
+                   Dim test = ui.Begin(Ui.Deck("Math", "1+1", "2", "2+2", "4"))
                    Assert.Equal("Your subject has been loaded. Press Next to begin. ", Ui.CardLines(test)(1))
                    Dim seen As New List(Of String)
                    For i = 1 To 4
@@ -64,7 +57,7 @@ Public Class StudyTestTests
                    Dim out = Console.Out
                    Console.SetOut(played)
                    Try
-                       Dim test = Begin(ui, Ui.Deck("Media", "{$I" & pic, "{$S" & clip, "{$B" & pic & "&&&" & clip, "done"))
+                       Dim test = ui.Begin(Ui.Deck("Media", "{$I" & pic, "{$S" & clip, "{$B" & pic & "&&&" & clip, "done"))
                        test.stNextButton.PerformClick()
                        Assert.True(test.infoPictureBox.Visible)
                        Assert.Equal(pic, test.infoPictureBox.ImageLocation)
@@ -87,7 +80,7 @@ Public Class StudyTestTests
     Public Sub UnplayableSound_SaysSoAndReturnsToManager()
         Ui.Run(Sub(ui)
                    File.WriteAllText("fake.wav", "just text")
-                   Dim test = Begin(ui, Ui.Deck("Media", "{$S" & Path.GetFullPath("fake.wav"), "a"))
+                   Dim test = ui.Begin(Ui.Deck("Media", "{$S" & Path.GetFullPath("fake.wav"), "a"))
                    test.stNextButton.PerformClick()
                    Ui.Pump()
                    Assert.Equal("Audio Player Error", ui.Shown.Last())
@@ -104,7 +97,7 @@ Public Class StudyTestTests
                    For i = 1 To 7
                        qa.Add("q" & i) : qa.Add("a" & i)
                    Next
-                   Dim test = Begin(ui, Ui.Deck("Long", qa.ToArray()))
+                   Dim test = ui.Begin(Ui.Deck("Long", qa.ToArray()))
                    For i = 1 To 11
                        test.stNextButton.PerformClick()
                    Next
@@ -122,7 +115,7 @@ Public Class StudyTestTests
     <Fact>
     Public Sub FontList_RedrawsCardInChosenFont()
         Ui.Run(Sub(ui)
-                   Dim test = Begin(ui, Ui.Deck("Math", "1+1", "2"))
+                   Dim test = ui.Begin(Ui.Deck("Math", "1+1", "2"))
                    Dim drawn As New List(Of Bitmap)
                    For Each index In {1, test.fontComboBox.Items.Count - 1}
                        test.fontComboBox.SelectedIndex = index
@@ -144,7 +137,7 @@ Public Class StudyTestTests
     <Fact>
     Public Sub Quit_ReturnsToManager()
         Ui.Run(Sub(ui)
-                   Dim test = Begin(ui, Ui.Deck("Math", "1+1", "2"))
+                   Dim test = ui.Begin(Ui.Deck("Math", "1+1", "2"))
                    Dim cm = Global.StudyCardz.My.MyProject.Forms.ContentManager
                    test.stQuitButton.PerformClick()
                    Assert.True(test.IsDisposed)
@@ -160,7 +153,7 @@ Public Class StudyTestTests
     Public Sub HelpMenu_ShowsHelpBoxesAndAbout()
         Ui.Run(Sub(ui)
                    File.WriteAllLines("studyCardzConfig.dll", {Hex(123456789012345678L)})
-                   Dim test = Begin(ui, Ui.Deck("Math", "1+1", "2"))
+                   Dim test = ui.Begin(Ui.Deck("Math", "1+1", "2"))
                    test.stHelpInstructions.PerformClick()
                    test.stHelpImage.PerformClick()
                    test.stHelpSound.PerformClick()

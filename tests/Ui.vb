@@ -135,6 +135,15 @@ Public NotInheritable Class Ui
         Return manager
     End Function
 
+    ''' <summary>
+    ''' Saves these decks, starts the Content Manager and begins a test of the first.
+    ''' </summary>
+    Public Function Begin(ByVal ParamArray decks() As Deck) As StudyTest
+        SaveDatabase(decks)
+        Start().beginButton.PerformClick()
+        Return Study()
+    End Function
+
     Public Shared Function Study() As StudyTest
         Return Application.OpenForms.OfType(Of StudyTest)().Single()
     End Function
