@@ -58,7 +58,15 @@ Public Class StudyTestTests
                    Console.SetOut(played)
                    Try
                        Dim test = ui.Begin(Ui.Deck("Media", "{$I" & pic, "{$S" & clip, "{$B" & pic & "&&&" & clip, "done"))
+                       ' Mono's PictureBox refuses a second load while the first still runs, so
+                       ' the test waits for it as a user's pace does.
+                       Dim loaded As Boolean = False
+                       AddHandler test.infoPictureBox.LoadCompleted, Sub() loaded = True
                        test.stNextButton.PerformClick()
+                       For i As Integer = 1 To 200
+                           If loaded Then Exit For
+                           Ui.Pump(1)
+                       Next
                        Assert.True(test.infoPictureBox.Visible)
                        Assert.Equal(pic, test.infoPictureBox.ImageLocation)
                        test.stNextButton.PerformClick()
