@@ -5,7 +5,7 @@ Public Class Deck
 
     Public Sub New()
         _deckName = ""
-        ' Every constructor creates a list, so deckCards is Nothing only if set so.
+        ' Every constructor sets a list, so deckCards is Nothing only if set or given so.
         _deckCards = New List(Of Card)
     End Sub
 

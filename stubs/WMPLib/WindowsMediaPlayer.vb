@@ -19,10 +19,7 @@ Namespace WMPLib
         ''' <summary>
         ''' Loads the file and starts it, as the real player's autoStart does.
         ''' </summary>
-        Public Property URL() As String
-            Get
-                Return _url
-            End Get
+        Public WriteOnly Property URL() As String
             Set(ByVal value As String)
                 stopMedia()
                 _url = value
