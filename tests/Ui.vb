@@ -14,7 +14,10 @@ Public NotInheritable Class Ui
     Public ReadOnly Shown As New List(Of String)
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly answers As New Queue(Of Action(Of Form))
-    Private ReadOnly answered As New HashSet(Of Form)
+    ''' <summary>
+    ''' How many timer ticks each open modal window has been seen for.
+    ''' </summary>
+    Private ReadOnly ticks As New Dictionary(Of Form, Integer)
 
     Private Shared ReadOnly work As New Concurrent.BlockingCollection(Of Action)
     Private Shared ReadOnly uiThread As Thread = StartUiThread()
@@ -52,10 +55,13 @@ Public NotInheritable Class Ui
                      Catch ex As Exception
                          failure = ex
                      End Try
-                     timer.Dispose()
+                     ' Closed while the timer still answers, so a window a closing form opens (the
+                     ' trial notice) cannot hold the UI thread when a test has failed.
+                     ui.answers.Clear()
                      For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                          f.Dispose()
                      Next
+                     timer.Dispose()
                      done.Set()
                  End Sub)
         If Not done.Wait(120000) Then failure = New TimeoutException("The UI thread did not finish.")
@@ -113,9 +119,17 @@ Public NotInheritable Class Ui
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
-        answered.RemoveWhere(Function(f) Not f.Visible)
+        For Each f As Form In ticks.Keys.Where(Function(x) Not x.Visible).ToArray()
+            ticks.Remove(f)
+        Next
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If f.Modal AndAlso f.Visible AndAlso answered.Add(f) Then
+            If Not (f.Modal AndAlso f.Visible) Then Continue For
+            Dim seen As Integer = 0
+            ticks.TryGetValue(f, seen)
+            ticks(f) = seen + 1
+            ' A file dialog is answered once it has been open a second, as a user waits for it to
+            ' show its folder: an Open pressed sooner blocks Mono's dialog.
+            If seen = If(f.GetType().DeclaringType Is GetType(CommonDialog), 20, 0) Then
                 Shown.Add(f.Text)
                 Dim answer As Action(Of Form) = If(answers.Count > 0, answers.Dequeue(), Sub(x) x.DialogResult = DialogResult.Cancel)
                 ' Posted, so the answer may open a modal window of its own while this timer ticks on.
