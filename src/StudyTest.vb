@@ -268,6 +268,10 @@ Public Class StudyTest
 
         currentStatusLabel.Text = "Waiting for next card."
 
+        ' The form now has its final size. Where auto scaling moved the controls after Resize
+        ' placed them (Mono's larger default font), they are placed again.
+        StudyTest_Resize(sender, e)
+
     End Sub
     'resize the form routine; causes all objects to relocate appropriately
     Private Sub StudyTest_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize

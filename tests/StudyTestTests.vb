@@ -31,6 +31,7 @@ Public Class StudyTestTests
         Ui.Run(Sub(ui)
                    Dim test = ui.Begin(Ui.Deck("Math", "1+1", "2", "2+2", "4"))
                    Assert.Equal("Your subject has been loaded. Press Next to begin. ", Ui.CardLines(test)(1))
+                   Assert.True(test.ClientRectangle.Contains(test.stNextButton.Bounds) AndAlso test.ClientRectangle.Contains(test.stQuitButton.Bounds))
                    Dim seen As New List(Of String)
                    For i = 1 To 4
                        test.stNextButton.PerformClick()
