@@ -72,7 +72,7 @@ Public NotInheritable Class Ui
 
     ''' <summary>
     ''' Each reply answers one modal window: a button's text presses it ("Yes", "No", "OK"); "=text"
-    ''' types text into an InputBox or a file dialog and presses OK or Open.
+    ''' types text into an InputBox and presses OK, or opens that file in a file dialog.
     ''' </summary>
     Public Sub Reply(ByVal ParamArray replies() As String)
         For Each r As String In replies
@@ -82,6 +82,13 @@ Public NotInheritable Class Ui
                     If reply.StartsWith("=") Then
                         Dim box As Control = f.Controls.OfType(Of TextBox)().Cast(Of Control)().Concat(
                             f.Controls.OfType(Of ComboBox)().Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)).First()
+                        If TypeOf box Is ComboBox Then
+                            ' A file dialog is first taken to the file's folder, as a user does: Mono's
+                            ' dialog may open in a folder that is gone, where it refuses every file.
+                            box.Text = Path.GetDirectoryName(reply.Substring(1))
+                            Press(f, "Open")
+                            Pump(20)
+                        End If
                         box.Text = reply.Substring(1)
                         Press(f, If(TypeOf box Is TextBox, "OK", "Open"))
                     Else
