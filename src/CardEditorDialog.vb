@@ -153,6 +153,7 @@ Public Class CardEditorDialog
             MsgBox(exc.StackTrace.ToString)
             unexpectedError = True
         Finally
+            fd.Dispose()
             If unexpectedError Then
                 MsgBox("Program executed with some errors!!!")
             End If

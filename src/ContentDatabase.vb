@@ -18,6 +18,7 @@ Public Class ContentDatabase
     ''' must treat True as the error case.
     ''' </summary>
     Public Function saveCurrentDeckSettings(ByRef allDecks As List(Of Deck)) As Boolean
+        Dim writer As FileStream = Nothing
         Dim ex1 As New Exception
 
         Try
@@ -29,13 +30,17 @@ Public Class ContentDatabase
             ' The path is plain concatenation, so directoryPath must end with a separator.
             ' FileMode.Create replaces any existing file, so the old contents are gone once
             ' writing starts.
-            Dim writer As New FileStream(directoryPath & fileName, FileMode.Create)
+            writer = New FileStream(directoryPath & fileName, FileMode.Create)
             x.Serialize(writer, currentDB)
             writer.Close()
 
             Return False
 
         Catch ex As Exception
+            ' writer is still Nothing if the failure came before the file was opened.
+            If writer IsNot Nothing Then
+                writer.Close()
+            End If
             MessageBox.Show("Serialization Save Error.", "Program Termination Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Return True
         End Try

@@ -63,6 +63,7 @@ Public Class ContentManager
                 ' closeError stays True, so contentManagerFormClosing_Action skips the save prompt
                 ' for this close.
                 Me.Close()
+                Exit Sub
             End If
 
             'populate subjectListBox with values in the allDecks collection

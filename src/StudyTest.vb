@@ -122,6 +122,8 @@ Public Class StudyTest
                 lines = (lines + strTokens(counti)) + " "
                 checkString = lines
             Else
+                ' The card has 11 ruled lines. Once the last is full, the words after it are not shown.
+                If tokenCount = stringLines.Length - 1 Then Exit For
                 stringLines(tokenCount) = lines
                 tokenCount = tokenCount + 1
                 lines = strTokens(counti) + " "
@@ -231,6 +233,7 @@ Public Class StudyTest
             'reset the card
             Me.cardLabel.Refresh()
         End Try
+        customFont.Dispose()
 
     End Sub
     'code to handle form loading and opening
@@ -495,7 +498,7 @@ Public Class StudyTest
     End Sub
     ''' <summary>
     ''' Reorders only virtualDeck, so cardList keeps its order and resetDeck can restore it. A
-    ''' one-card deck calls rnd.Next(0, 0), which returns 0, so the card swaps with itself.
+    ''' one-card deck calls rnd.Next(0, 1), which returns 0, so the card swaps with itself.
     ''' </summary>
     Private Sub shuffleDeck()
         'shuffle algorithm
@@ -512,7 +515,7 @@ Public Class StudyTest
         rnd = New Random()
 
         For cycle = 0 To virtualDeck.Length - 1
-            start = rnd.Next(0, virtualDeck.Length - 1)
+            start = rnd.Next(0, virtualDeck.Length)
             temp = virtualDeck(start)
             virtualDeck(start) = virtualDeck(cycle)
             virtualDeck(cycle) = temp

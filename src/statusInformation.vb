@@ -199,6 +199,7 @@ Public Class StatusInformation
         End If
         contentManagerStatusLabel.Text = str
         contentManagerToolTip.SetToolTip(currentQuestionTextBox, str)
+        contentManagerToolTip.SetToolTip(currentQuestionLabel, str)
     End Sub
 
     Private Sub currentAnswerTextBoxLabel_Info(ByVal sender As Object, ByVal e As System.EventArgs) Handles currentAnswerTextBox.MouseHover, currentAnswerLabel.MouseHover
@@ -212,6 +213,7 @@ Public Class StatusInformation
         End If
         contentManagerStatusLabel.Text = str
         contentManagerToolTip.SetToolTip(currentAnswerTextBox, str)
+        contentManagerToolTip.SetToolTip(currentAnswerLabel, str)
     End Sub
 
     Private Sub exitButton_Info(ByVal sender As Object, ByVal e As System.EventArgs) Handles exitButton.MouseHover

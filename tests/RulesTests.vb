@@ -20,13 +20,18 @@ Public Class RulesTests
     Public Sub WriteCard_WrapsWholeWordsUnderSixtyCharacters()
         Ui.Run(Sub(ui)
                    Dim words = Enumerable.Range(10, 30).Select(Function(i) "word" & i).ToArray()
-                   Dim test = ui.Begin(Ui.Deck("Long", String.Join(" ", words), "a"))
+                   Dim many = Enumerable.Range(100, 81).Select(Function(i) "word" & i).ToArray()
+                   Dim test = ui.Begin(Ui.Deck("Long", String.Join(" ", words), String.Join(" ", many)))
                    test.stNextButton.PerformClick()
                    Dim lines = Ui.CardLines(test).Skip(1).Where(Function(l) Not String.IsNullOrEmpty(l)).ToArray()
                    Assert.Equal(4, lines.Length)
                    Assert.Equal(String.Join(" ", words.Take(8)) & " ", lines(0))
                    Assert.All(lines, Sub(l) Assert.True(l.Length <= 60))
                    Assert.Equal(String.Join(" ", words), String.Concat(lines).TrimEnd())
+                   ' 81 words at seven a line need twelve lines: the card's eleven fill up and no error shows.
+                   test.stNextButton.PerformClick()
+                   Assert.Equal(String.Join(" ", many.Skip(70).Take(7)) & " ", Ui.CardLines(test)(11))
+                   Assert.DoesNotContain("Unknown Database Error", ui.Shown)
                End Sub)
     End Sub
 
