@@ -16,7 +16,7 @@ Public Class StudyTest
     ''' Holds the side the next Next press will show, not the side on screen. After a question is
     ''' shown it holds ANSWER, and after an answer it holds QUESTION.
     ''' </summary>
-    Private elementSelector As Integer = 1
+    Private elementSelector As Integer = QUESTION
     ''' <summary>
     ''' Position in virtualDeck of the current card. -1 means no card has been shown yet, so the
     ''' first Next moves it to 0.
@@ -250,7 +250,7 @@ Public Class StudyTest
         ' Must exist before any navigation, since nextItem, shuffleDeck, resetDeck and quitItem
         ' all call Player.controls.stop.
         Player = New WindowsMediaPlayerClass()
-        elementSelector = 1
+        elementSelector = QUESTION
 
         'set the deck index to a preset (non-allowed) value
         'setting this to (-1) guaruntees that a valid index exists
@@ -347,7 +347,7 @@ Public Class StudyTest
         Dim loadAtControlCode As Boolean = False
 
 
-        If elementSelector = 1 Then
+        If elementSelector = QUESTION Then
             ' deckIndex runs from -1 to totalLength - 2 here, so the increment lands on 0 to
             ' totalLength - 1.
             If deckIndex >= -1 And deckIndex < (totalLength - 1) Then
@@ -362,22 +362,22 @@ Public Class StudyTest
                     controlCode = "..."
                 End If
 
-                elementSelector = 2
+                elementSelector = ANSWER
                 loadAtControlCode = True
             Else
                 Exit Sub
             End If
-        ElseIf elementSelector = 2 Then
+        ElseIf elementSelector = ANSWER Then
             ' The Else case is reached through previousItem from the first card's question. It
             ' shows nothing and leaves deckIndex at 0 with QUESTION next, so the following Next
             ' advances to index 1.
             If deckIndex >= 0 Then
 
                 cardText = (cardList(virtualDeck(deckIndex))).answer
-                elementSelector = 1
+                elementSelector = QUESTION
                 loadAtControlCode = True
             Else
-                elementSelector = 1
+                elementSelector = QUESTION
                 deckIndex = 0
             End If
         End If
@@ -523,7 +523,7 @@ Public Class StudyTest
         ' Shuffle and reset both return to the start state: no card shown and the question side
         ' next.
         deckIndex = -1
-        elementSelector = 1
+        elementSelector = QUESTION
         writeCard("Cards have been shuffled. Press Next to begin.")
         currentStatusLabel.Text = "The deck of cards have been shuffled."
     End Sub
@@ -537,7 +537,7 @@ Public Class StudyTest
             virtualDeck(count) = count
         Next
         deckIndex = -1
-        elementSelector = 1
+        elementSelector = QUESTION
 
         writeCard("Cards have been reset. Press Next to begin")
         currentStatusLabel.Text = "The deck of cards has been reset its original order."
