@@ -2,7 +2,6 @@ Public Class CardEditorDialog
     Dim _deckName As String = Nothing
     Dim _cardQuestion As String = ""
     Dim _cardAnswer As String = ""
-    Dim unvStr As String = ""
     Public Sub New(ByVal deckName As String)
         ' This call is required by the designer.
         InitializeComponent()

@@ -19,7 +19,6 @@ Public Class ContentDatabase
     ''' </summary>
     Public Function saveCurrentDeckSettings(ByRef allDecks As List(Of Deck)) As Boolean
         Dim writer As FileStream = Nothing
-        Dim ex1 As New Exception
 
         Try
             ' save settings
@@ -48,7 +47,6 @@ Public Class ContentDatabase
 
     Public Function loadCurrentDeckSettings(ByRef allDecks As List(Of Deck)) As Boolean
         Dim reader As FileStream = Nothing
-        Dim ex1 As New Exception
 
         Try
             ' A missing file counts as success and leaves allDecks as the caller passed it.
@@ -60,10 +58,8 @@ Public Class ContentDatabase
             Dim x As XmlSerializer = New XmlSerializer(GetType(CurrentDatabase))
             reader = New FileStream(directoryPath & fileName, FileMode.Open)
 
-            Dim currentDB As New CurrentDatabase
-            currentDB = CType(x.Deserialize(reader), CurrentDatabase)
+            Dim currentDB As CurrentDatabase = CType(x.Deserialize(reader), CurrentDatabase)
 
-            allDecks = New List(Of Deck)
             ' allDecks is ByRef, so the caller's variable now points to the deserialized list.
             allDecks = currentDB.allDecks
 

@@ -542,7 +542,6 @@ Public Class ContentManager
             ' last subject.
             Dim currentSel = subjectListBox.SelectedIndex
             Dim currentDeckName As String = allDecks(subjectListBox.SelectedIndex).deckName 'get the currently selected deck name
-            Dim currentDeck As Deck = allDecks(subjectListBox.SelectedIndex)
             Dim inputFromUser As String = InputBox("Enter the new name of Subject: " & currentDeckName, _
                        "Rename Subject", currentDeckName)
             If inputFromUser <> "" Then
@@ -710,7 +709,6 @@ Public Class ContentManager
                 Exit Sub
             End If
             Dim deleteResponse As DialogResult
-            deleteResponse = Windows.Forms.DialogResult.None
             ' The prompt shows the card's list text, which includes the number assigned during the
             ' last refresh.
             Dim selectedCard As String = cardListBox.SelectedItem.ToString
@@ -756,7 +754,6 @@ Public Class ContentManager
                 If newSave Then 'if the user has made changes but not saved...
                     'then, show a Messagebox asking the user if they want to save 
                     Dim saveResponse As DialogResult
-                    saveResponse = Windows.Forms.DialogResult.None
                     saveResponse = MessageBox.Show("Save current content data before continuing?", "Save Study Cardz Database", _
                                         MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                     If saveResponse = Windows.Forms.DialogResult.Yes Then 'if user hits the "Yes" button then...
@@ -829,12 +826,10 @@ Public Class ContentManager
             'updates the listbox contents with values from the allDecks collection
             subjectListBox.Items.Clear() 'clear all items from the SubjectListBox
             allDecks.TrimExcess()
-            For Each deck As Deck In allDecks 'For each deck in allDecks, set currentDeck to point to that deck and copy it to the SubjectListbox
-                Dim currentDeck As Deck
-                currentDeck = deck
+            For Each deck As Deck In allDecks 'For each deck in allDecks, copy it to the SubjectListbox
                 ' The Deck objects themselves are added. The text shown is whatever Deck.ToString
                 ' returns, and the order matches allDecks.
-                subjectListBox.Items.Add(currentDeck)
+                subjectListBox.Items.Add(deck)
             Next
             ' Selects the last subject, or -1 when there are none.
             subjectListBox.SelectedIndex = subjectListBox.Items.Count - 1
@@ -942,7 +937,6 @@ Public Class ContentManager
         '******************************************************************************
         If closeError = False AndAlso newSave Then 'if there is no error, and the user has changed the content, then...
             Dim saveResponse As DialogResult
-            saveResponse = Windows.Forms.DialogResult.None
             ' There is no Cancel choice, and this handler never cancels the close, so the form
             ' always closes after the prompt.
             saveResponse = MessageBox.Show("Save current content data before closing?", "Save Study Cardz Database", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)

@@ -16,7 +16,7 @@ Public Class StringTokenizer
             sub_s = str.Substring(start, index - start)
             sub_s = sub_s.Trim
             ' Blank lines are dropped, avoiding double spaces.
-            If sub_s.Substring(0) <> "" Then
+            If sub_s <> "" Then
                 ns = ns & sub_s & " "
             End If
             ' Skips both CrLf characters; a lone Lf is not split.
@@ -34,7 +34,6 @@ Public Class StringTokenizer
             tokens.Add("")
         Else
             str = str.Trim
-            Dim s As String = ""
             Dim start As Integer = 0, ending As Integer = 0, index As Integer = 0
 
             While index <= str.Length - 1

@@ -36,7 +36,6 @@ Public Class StudyTest
     Private cardList As List(Of Card)
 
     Private programUnlock As Boolean = True
-    Private cardIndexes() As Integer
 
     'a track of the current displayed deck id
     Private currentProductNumber As String
@@ -67,12 +66,10 @@ Public Class StudyTest
 
     End Sub
     Public Sub setDeck(ByVal deck As Deck, ByVal pn As String, ByVal rk As String)
-        'A List(of Card) is the generic
-        'equivallent to an ArrayList()
         currentProductNumber = pn
         currentRegistrationKey = rk
-        cardList = New List(Of Card)
-
+        'A List(of Card) is the generic
+        'equivallent to an ArrayList()
         cardList = deck.deckCards
         ' loadVirtualDeck must come before fillVirtualDeck, which writes into the array it sizes.
         loadVirtualDeck(cardList.Count)
@@ -647,8 +644,6 @@ Public Class StudyTest
 
         Else
 
-            Dim appColor As Color
-
             'set the color dialog
             Dim cd As New ColorDialog()
             ' Only the basic palette is offered, and the custom colour section cannot be opened.
@@ -658,9 +653,8 @@ Public Class StudyTest
 
             'if the user has selected ok
             If (cd.ShowDialog() = DialogResult.OK) Then
-                appColor = cd.Color
                 'set the background, form's color to the selected color
-                Me.cardBackgroundPicturebox.BackColor = appColor
+                Me.cardBackgroundPicturebox.BackColor = cd.Color
                 Me.cardBackgroundPicturebox.Image = Nothing
                 Return
 
