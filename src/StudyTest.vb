@@ -51,10 +51,10 @@ Public Class StudyTest
     ''' Sets the identity order 0, 1, 2, ..., so position n shows cardList(n).
     ''' </summary>
     Private Sub fillVirtualDeck()
-        Dim count1 As Integer
+        Dim position As Integer
         Dim upperBound As Integer = virtualDeck.Length - 1
-        For count1 = 0 To upperBound
-            virtualDeck(count1) = count1
+        For position = 0 To upperBound
+            virtualDeck(position) = position
         Next
     End Sub
     ''' <summary>
@@ -65,9 +65,9 @@ Public Class StudyTest
         ReDim virtualDeck(length - 1)
 
     End Sub
-    Public Sub setDeck(ByVal deck As Deck, ByVal pn As String, ByVal rk As String)
-        currentProductNumber = pn
-        currentRegistrationKey = rk
+    Public Sub setDeck(ByVal deck As Deck, ByVal productNumber As String, ByVal registrationKey As String)
+        currentProductNumber = productNumber
+        currentRegistrationKey = registrationKey
         'A List(of Card) is the generic
         'equivallent to an ArrayList()
         cardList = deck.deckCards
@@ -77,11 +77,11 @@ Public Class StudyTest
     End Sub
     'clear the text from the card
     Private Sub clearCardLines()
-        Dim count1 As Integer
+        Dim lineIndex As Integer
         cardLabel.Text = ""
         Dim upperBound As Integer = stringLines.Length - 1
-        For count1 = 0 To upperBound
-            stringLines(count1) = ""
+        For lineIndex = 0 To upperBound
+            stringLines(lineIndex) = ""
         Next
         ' Repaints at once so the cleared card shows even if nothing is written after.
         cardLabel.Refresh()
@@ -92,7 +92,7 @@ Public Class StudyTest
         clearCardLines()
 
         'word-wrap settings at 60 wide
-        Dim counti As Integer
+        Dim tokenIndex As Integer
         ' A token joins the current line only while the line, trailing spaces included, plus that
         ' token stays under 60 characters. Example: a 55-character line and "seven" make 60, so
         ' "seven" starts the next line.
@@ -101,41 +101,41 @@ Public Class StudyTest
         'define arrays which give us string tokens
         'arrays are intentionally meant to last
         Dim strTokens As List(Of String)
-        Dim tokenCount As Integer
-        Dim tk As New StringTokenizer
+        Dim lineIndex As Integer
+        Dim tokenizer As New StringTokenizer
         ' Newlines are removed first, so the only line breaks are the ones made here.
-        str = tk.deleteNewLines(str)
-        tk.setTokenizer(str)
-        strTokens = tk.getStringTokens
-        Dim lines As String = Nothing
+        str = tokenizer.deleteNewLines(str)
+        tokenizer.setTokenizer(str)
+        strTokens = tokenizer.getStringTokens
+        Dim currentLine As String = Nothing
         ' Numbering starts at 1 to match the first ruled line the Paint handler writes on.
-        tokenCount = 1
+        lineIndex = 1
 
         'cycle and store word tokens into each line
         Dim checkString As String = Nothing
-        For counti = 0 To strTokens.Count - 1
-            checkString = checkString + strTokens(counti)
+        For tokenIndex = 0 To strTokens.Count - 1
+            checkString = checkString + strTokens(tokenIndex)
             If checkString.Length < lineLength Then
-                lines = (lines + strTokens(counti)) + " "
-                checkString = lines
+                currentLine = (currentLine + strTokens(tokenIndex)) + " "
+                checkString = currentLine
             Else
                 ' The card has 11 ruled lines. Once the last is full, the words after it are not shown.
-                If tokenCount = stringLines.Length - 1 Then Exit For
-                stringLines(tokenCount) = lines
-                tokenCount = tokenCount + 1
-                lines = strTokens(counti) + " "
-                checkString = lines
+                If lineIndex = stringLines.Length - 1 Then Exit For
+                stringLines(lineIndex) = currentLine
+                lineIndex = lineIndex + 1
+                currentLine = strTokens(tokenIndex) + " "
+                checkString = currentLine
             End If
         Next
         ' Stores the last partial line. Without this the final words never reach the card.
-        stringLines(tokenCount) = lines
+        stringLines(lineIndex) = currentLine
         cardLabel.Refresh()
 
     End Sub
     'draw the card
-    Private Sub drawoutputlabel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles cardLabel.Paint
+    Private Sub cardLabel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles cardLabel.Paint
         'attempts to draw the text which is currently
-        'stored in the lines()
+        'stored in stringLines()
         'based on indicies 1-11 until the card is filled
         'starts drawing at index 0 (first blank line)
 
@@ -146,25 +146,25 @@ Public Class StudyTest
         Dim xLoc As Integer = 0
         Dim widthLoc As Integer = 532
 
-        Dim yLoc1 As Integer = 43
-        Dim yLoc As Integer
+        Dim topLineY As Integer = 43
+        Dim bottomLineY As Integer
 
         ' Used only as the y of the red margin line (46 and 47), just under the double blue line
         ' at 43 and 44.
-        Dim fontHeight As Integer = 46
+        Dim redLineY As Integer = 46
 
         Dim lineSpace As Integer = 27
-        Dim lineSpaceTotal As Integer
+        Dim textHeight As Integer
         Dim lineSpaces(11) As Integer
 
         'populate the array so that we have
         'a y coordinate based on where it is on a card
         '(based upon the lined style index cards)
         lineSpaces(0) = 0
-        lineSpaces(1) = yLoc1
+        lineSpaces(1) = topLineY
         lineSpaces(2) = lineSpaces(1) + 33
-        For count4 = 3 To 11
-            lineSpaces(count4) = lineSpaces(count4 - 1) + lineSpace
+        For line = 3 To 11
+            lineSpaces(line) = lineSpaces(line - 1) + lineSpace
         Next
         'set the font based on user selection
         'if any exception is thrown, attempt to load a serif font
@@ -182,43 +182,43 @@ Public Class StudyTest
 
             'draw the blue line which acts as the top margin
 
-            e.Graphics.DrawLine(System.Drawing.Pens.DarkBlue, xLoc, yLoc1, widthLoc, yLoc1)
+            e.Graphics.DrawLine(System.Drawing.Pens.DarkBlue, xLoc, topLineY, widthLoc, topLineY)
 
             ' This block runs only when elementSelector is QUESTION. Because elementSelector holds
             ' the next side, that is while an answer or a start message is on the card, so a
             ' question face is drawn without lines.
-            e.Graphics.DrawLine(System.Drawing.Pens.DarkBlue, xLoc, yLoc1 + 1, widthLoc, yLoc1 + 1)
+            e.Graphics.DrawLine(System.Drawing.Pens.DarkBlue, xLoc, topLineY + 1, widthLoc, topLineY + 1)
             'draw the red line
-            e.Graphics.DrawLine(System.Drawing.Pens.DarkRed, xLoc, fontHeight, widthLoc, fontHeight)
-            e.Graphics.DrawLine(System.Drawing.Pens.DarkRed, xLoc, fontHeight + 1, widthLoc, fontHeight + 1)
+            e.Graphics.DrawLine(System.Drawing.Pens.DarkRed, xLoc, redLineY, widthLoc, redLineY)
+            e.Graphics.DrawLine(System.Drawing.Pens.DarkRed, xLoc, redLineY + 1, widthLoc, redLineY + 1)
 
             'draw the rest of the blue lines
-            For count2 = 2 To 11
-                e.Graphics.DrawLine(System.Drawing.Pens.DarkBlue, xLoc, lineSpaces(count2), widthLoc, lineSpaces(count2))
+            For line = 2 To 11
+                e.Graphics.DrawLine(System.Drawing.Pens.DarkBlue, xLoc, lineSpaces(line), widthLoc, lineSpaces(line))
             Next
             'draw the black line which acts as the bottom margin
-            yLoc = lineSpaces(11) + 9
-            e.Graphics.DrawLine(System.Drawing.Pens.Black, xLoc, yLoc, widthLoc, yLoc)
+            bottomLineY = lineSpaces(11) + 9
+            e.Graphics.DrawLine(System.Drawing.Pens.Black, xLoc, bottomLineY, widthLoc, bottomLineY)
         End If
         'try to draw the text 
 
         Try
             ' Each line's text starts font.Height above its rule, plus 3, so the text rests on the
             ' rule. A taller font moves text upward rather than spacing the lines further apart.
-            lineSpaceTotal = customFont.Height
+            textHeight = customFont.Height
 
             'draw each string 
-            e.Graphics.DrawString(stringLines(1), customFont, Brushes.Black, xLoc + 10, (lineSpaces(1) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(2), customFont, Brushes.Black, xLoc + 10, (lineSpaces(2) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(3), customFont, Brushes.Black, xLoc + 10, (lineSpaces(3) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(4), customFont, Brushes.Black, xLoc + 10, (lineSpaces(4) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(5), customFont, Brushes.Black, xLoc + 10, (lineSpaces(5) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(6), customFont, Brushes.Black, xLoc + 10, (lineSpaces(6) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(7), customFont, Brushes.Black, xLoc + 10, (lineSpaces(7) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(8), customFont, Brushes.Black, xLoc + 10, (lineSpaces(8) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(9), customFont, Brushes.Black, xLoc + 10, (lineSpaces(9) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(10), customFont, Brushes.Black, xLoc + 10, (lineSpaces(10) - lineSpaceTotal) + 3)
-            e.Graphics.DrawString(stringLines(11), customFont, Brushes.Black, xLoc + 10, (lineSpaces(11) - lineSpaceTotal) + 3)
+            e.Graphics.DrawString(stringLines(1), customFont, Brushes.Black, xLoc + 10, (lineSpaces(1) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(2), customFont, Brushes.Black, xLoc + 10, (lineSpaces(2) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(3), customFont, Brushes.Black, xLoc + 10, (lineSpaces(3) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(4), customFont, Brushes.Black, xLoc + 10, (lineSpaces(4) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(5), customFont, Brushes.Black, xLoc + 10, (lineSpaces(5) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(6), customFont, Brushes.Black, xLoc + 10, (lineSpaces(6) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(7), customFont, Brushes.Black, xLoc + 10, (lineSpaces(7) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(8), customFont, Brushes.Black, xLoc + 10, (lineSpaces(8) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(9), customFont, Brushes.Black, xLoc + 10, (lineSpaces(9) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(10), customFont, Brushes.Black, xLoc + 10, (lineSpaces(10) - textHeight) + 3)
+            e.Graphics.DrawString(stringLines(11), customFont, Brushes.Black, xLoc + 10, (lineSpaces(11) - textHeight) + 3)
 
         Catch ex As Exception
             'if some kind of exception occurs, show a warning
@@ -612,9 +612,9 @@ Public Class StudyTest
         Dim installedFonts As New System.Drawing.Text.InstalledFontCollection
 
         Me.fontComboBox.Items.Add("Select Font")
-        For Each i In installedFonts.Families
+        For Each family In installedFonts.Families
 
-            Me.fontComboBox.Items.Add(i.Name)
+            Me.fontComboBox.Items.Add(family.Name)
         Next
         ' Setting SelectedIndex raises SelectedIndexChanged, which repaints the card.
         Me.fontComboBox.SelectedIndex = 0
@@ -645,16 +645,16 @@ Public Class StudyTest
         Else
 
             'set the color dialog
-            Dim cd As New ColorDialog()
+            Dim colorDialog As New ColorDialog()
             ' Only the basic palette is offered, and the custom colour section cannot be opened.
-            cd.AllowFullOpen = False
+            colorDialog.AllowFullOpen = False
 
 
 
             'if the user has selected ok
-            If (cd.ShowDialog() = DialogResult.OK) Then
+            If (colorDialog.ShowDialog() = DialogResult.OK) Then
                 'set the background, form's color to the selected color
-                Me.cardBackgroundPicturebox.BackColor = cd.Color
+                Me.cardBackgroundPicturebox.BackColor = colorDialog.Color
                 Me.cardBackgroundPicturebox.Image = Nothing
                 Return
 
