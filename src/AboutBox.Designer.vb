@@ -28,7 +28,7 @@ Partial Class AboutBox
         Me.regCalcLabel = New System.Windows.Forms.Label()
         Me.psnCalcLabel = New System.Windows.Forms.Label()
         Me.registrationLabel = New System.Windows.Forms.Label()
-        Me.produclNumberLabel = New System.Windows.Forms.Label()
+        Me.productNumberLabel = New System.Windows.Forms.Label()
         Me.versionLabel = New System.Windows.Forms.Label()
         Me.productLabel = New System.Windows.Forms.Label()
         Me.companyLabel = New System.Windows.Forms.Label()
@@ -93,15 +93,15 @@ Partial Class AboutBox
         Me.registrationLabel.Text = "Registration Key:"
         Me.registrationLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'produclNumberLabel
+        'productNumberLabel
         '
-        Me.produclNumberLabel.Anchor = System.Windows.Forms.AnchorStyles.None
-        Me.produclNumberLabel.Location = New System.Drawing.Point(31, 355)
-        Me.produclNumberLabel.Name = "produclNumberLabel"
-        Me.produclNumberLabel.Size = New System.Drawing.Size(116, 15)
-        Me.produclNumberLabel.TabIndex = 30
-        Me.produclNumberLabel.Text = "Product Serial Number: "
-        Me.produclNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.productNumberLabel.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.productNumberLabel.Location = New System.Drawing.Point(31, 355)
+        Me.productNumberLabel.Name = "productNumberLabel"
+        Me.productNumberLabel.Size = New System.Drawing.Size(116, 15)
+        Me.productNumberLabel.TabIndex = 30
+        Me.productNumberLabel.Text = "Product Serial Number: "
+        Me.productNumberLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'versionLabel
         '
@@ -211,7 +211,7 @@ Partial Class AboutBox
         Me.Controls.Add(Me.regCalcLabel)
         Me.Controls.Add(Me.psnCalcLabel)
         Me.Controls.Add(Me.registrationLabel)
-        Me.Controls.Add(Me.produclNumberLabel)
+        Me.Controls.Add(Me.productNumberLabel)
         Me.Controls.Add(Me.versionLabel)
         Me.Controls.Add(Me.productLabel)
         Me.Controls.Add(Me.companyLabel)
@@ -240,7 +240,7 @@ Partial Class AboutBox
     Friend WithEvents regCalcLabel As System.Windows.Forms.Label
     Friend WithEvents psnCalcLabel As System.Windows.Forms.Label
     Friend WithEvents registrationLabel As System.Windows.Forms.Label
-    Friend WithEvents produclNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents productNumberLabel As System.Windows.Forms.Label
     Friend WithEvents versionLabel As System.Windows.Forms.Label
     Friend WithEvents productLabel As System.Windows.Forms.Label
     Friend WithEvents companyLabel As System.Windows.Forms.Label

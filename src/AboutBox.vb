@@ -7,12 +7,12 @@ Public NotInheritable Partial Class AboutBox
     ''' The labels are shown only on Load, so the values are just stored here after
     ''' InitializeComponent has built the form.
     ''' </summary>
-    Public Sub New(ByVal psn As String, ByVal rk As String)
+    Public Sub New(ByVal productNumber As String, ByVal registrationKey As String)
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-        serialNumber = psn
-        currentRegKey = rk
+        serialNumber = productNumber
+        currentRegKey = registrationKey
 
     End Sub
 

@@ -50,8 +50,8 @@ Public Class CardEditorDialog
     End Property
 
     Private Sub comboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles questionTypeComboBox.SelectedIndexChanged, answerTypeComboBox.SelectedIndexChanged
-        Dim pStr = ""
-        Dim sStr = ""
+        Dim imageFile = ""
+        Dim soundFile = ""
         Dim theCombo As ComboBox = TryCast(sender, ComboBox)
         Dim theTextBox As TextBox = Nothing
         If theCombo.Equals(questionTypeComboBox) Then
@@ -68,41 +68,41 @@ Public Class CardEditorDialog
         theCombo.Text = ""
 
         If (theCombo.SelectedIndex = 1) Then
-            pStr = selectFile("Image Files(*.bmp;*.jpg;*.gif)|*.bmp;*.jpg;*.gif")
-            If (pStr = "") Then
-                pStr = "No image file Selected"
+            imageFile = selectFile("Image Files(*.bmp;*.jpg;*.gif)|*.bmp;*.jpg;*.gif")
+            If (imageFile = "") Then
+                imageFile = "No image file Selected"
             End If
             ' The three-character prefix marks the text as a file reference, and its last
             ' character tells picture, sound or both apart. With no file chosen, the placeholder
             ' message follows the prefix in place of a path.
-            theTextBox.Text = Chr(123) + Chr(36) + Chr(73) + pStr
+            theTextBox.Text = Chr(123) + Chr(36) + Chr(73) + imageFile
             theTextBox.ReadOnly = True
 
         ElseIf (theCombo.SelectedIndex = 2) Then
-            sStr = selectFile("Audio Files(*.mp3;*.wav)|*.mp3;*.wav")
-            If (sStr = "") Then
-                sStr = "No audio file Selected."
+            soundFile = selectFile("Audio Files(*.mp3;*.wav)|*.mp3;*.wav")
+            If (soundFile = "") Then
+                soundFile = "No audio file Selected."
             End If
-            theTextBox.Text = Chr(123) + Chr(36) + Chr(83) + sStr
+            theTextBox.Text = Chr(123) + Chr(36) + Chr(83) + soundFile
             theTextBox.ReadOnly = True
         ElseIf (theCombo.SelectedIndex = 3) Then
             ' The message boxes tell the user which of the two pickers that follow is which.
             MessageBox.Show("Choose Image File First", "Image File")
 
-            pStr = selectFile("Image Files(*.bmp;*.jpg;*.gif)|*.bmp;*.jpg;*.gif")
-            If (pStr = "") Then
-                pStr = "No picture file selected."
+            imageFile = selectFile("Image Files(*.bmp;*.jpg;*.gif)|*.bmp;*.jpg;*.gif")
+            If (imageFile = "") Then
+                imageFile = "No picture file selected."
             End If
             MessageBox.Show("Choose Audio File", "Sound File")
-            sStr = selectFile("Audio Files(*.mp3;*.wav)|*.mp3;*.wav")
-            If (sStr = "") Then
-                sStr = "No audio file selected."
+            soundFile = selectFile("Audio Files(*.mp3;*.wav)|*.mp3;*.wav")
+            If (soundFile = "") Then
+                soundFile = "No audio file selected."
             End If
 
             ' The combined form stores the picture path first, then three Chr(38) separators, then
             ' the sound path, in the same order the two pickers open. An empty pick in either
             ' picker still yields a placeholder, so both parts are always present.
-            theTextBox.Text = Chr(123) + Chr(36) + Chr(66) + pStr + Chr(38) + Chr(38) + Chr(38) + sStr
+            theTextBox.Text = Chr(123) + Chr(36) + Chr(66) + imageFile + Chr(38) + Chr(38) + Chr(38) + soundFile
             theTextBox.ReadOnly = True
 
         End If
@@ -127,21 +127,21 @@ Public Class CardEditorDialog
         ' On cancel or any exception, fName stays empty and the caller substitutes its placeholder
         ' text.
         Dim unexpectedError As Boolean
-        Dim fd As OpenFileDialog = New OpenFileDialog
+        Dim fileDialog As OpenFileDialog = New OpenFileDialog
 
         Dim result As DialogResult
         'this will be used to get the file location info
         Dim fName As String = ""
         Try
 
-            fd.AddExtension = True
-            fd.Multiselect = False
-            fd.Filter = filter
-            result = fd.ShowDialog()
+            fileDialog.AddExtension = True
+            fileDialog.Multiselect = False
+            fileDialog.Filter = filter
+            result = fileDialog.ShowDialog()
 
             If (result = DialogResult.OK) Then
-                If (fd.CheckFileExists And fd.CheckPathExists) Then
-                    fName = fd.FileName
+                If (fileDialog.CheckFileExists And fileDialog.CheckPathExists) Then
+                    fName = fileDialog.FileName
 
                 End If
             End If
@@ -152,7 +152,7 @@ Public Class CardEditorDialog
             MsgBox(exc.StackTrace.ToString)
             unexpectedError = True
         Finally
-            fd.Dispose()
+            fileDialog.Dispose()
             If unexpectedError Then
                 MsgBox("Program executed with some errors!!!")
             End If

@@ -25,12 +25,12 @@ Public Class ContentDatabase
             Dim currentDB As New CurrentDatabase
             currentDB.allDecks = allDecks
 
-            Dim x As XmlSerializer = New XmlSerializer(GetType(CurrentDatabase))
+            Dim serializer As XmlSerializer = New XmlSerializer(GetType(CurrentDatabase))
             ' The path is plain concatenation, so directoryPath must end with a separator.
             ' FileMode.Create replaces any existing file, so the old contents are gone once
             ' writing starts.
             writer = New FileStream(directoryPath & fileName, FileMode.Create)
-            x.Serialize(writer, currentDB)
+            serializer.Serialize(writer, currentDB)
             writer.Close()
 
             Return False
@@ -55,10 +55,10 @@ Public Class ContentDatabase
                 Return False
             End If
 
-            Dim x As XmlSerializer = New XmlSerializer(GetType(CurrentDatabase))
+            Dim serializer As XmlSerializer = New XmlSerializer(GetType(CurrentDatabase))
             reader = New FileStream(directoryPath & fileName, FileMode.Open)
 
-            Dim currentDB As CurrentDatabase = CType(x.Deserialize(reader), CurrentDatabase)
+            Dim currentDB As CurrentDatabase = CType(serializer.Deserialize(reader), CurrentDatabase)
 
             ' allDecks is ByRef, so the caller's variable now points to the deserialized list.
             allDecks = currentDB.allDecks
@@ -73,12 +73,12 @@ Public Class ContentDatabase
                 reader.Close()
             End If
 
-            Dim yn As DialogResult = MessageBox.Show("Study Cardz database file corrupted!" & vbNewLine & vbNewLine & _
+            Dim createResponse As DialogResult = MessageBox.Show("Study Cardz database file corrupted!" & vbNewLine & vbNewLine & _
                                                      "If you create a new database file, your program will work propery again, but you will lose all previously saved information." & vbNewLine & vbNewLine & _
                                                      "If you do not create a new database file, your program may never work again." & vbNewLine & vbNewLine & _
                                                      "Create new database file?", _
                                                      "Fatal Termination Error - Deserialization Database Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-            If (yn = Windows.Forms.DialogResult.Yes) Then
+            If (createResponse = Windows.Forms.DialogResult.Yes) Then
                 File.Delete(directoryPath & fileName)
                 MessageBox.Show("The previous Study Cardz directory and database have successfully been erased." & vbNewLine & vbNewLine & _
                                 "Please restart the program.", "Study Cardz Database Reformat", MessageBoxButtons.OK, MessageBoxIcon.Information)

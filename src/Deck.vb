@@ -14,9 +14,9 @@ Public Class Deck
         _deckCards = New List(Of Card)
     End Sub
 
-    Public Sub New(ByVal name As String, ByVal _cards As List(Of Card))
+    Public Sub New(ByVal name As String, ByVal cards As List(Of Card))
         _deckName = name
-        _deckCards = _cards
+        _deckCards = cards
     End Sub
 
     Public Property deckName() As String

@@ -6,27 +6,27 @@ Public Class StringTokenizer
     End Sub
     Public Function deleteNewLines(ByVal s As String) As String
         Dim str As String = s
-        Dim sub_s As String = ""
+        Dim line As String = ""
         Dim index As Integer = 0
         Dim start As Integer = 0
-        Dim ns As String = ""
+        Dim result As String = ""
         str = str.TrimStart()
         index = str.IndexOf(ControlChars.CrLf, start)
         While index <> -1
-            sub_s = str.Substring(start, index - start)
-            sub_s = sub_s.Trim
+            line = str.Substring(start, index - start)
+            line = line.Trim
             ' Blank lines are dropped, avoiding double spaces.
-            If sub_s <> "" Then
-                ns = ns & sub_s & " "
+            If line <> "" Then
+                result = result & line & " "
             End If
             ' Skips both CrLf characters; a lone Lf is not split.
             start = index + 2
             index = str.IndexOf(ControlChars.CrLf, start)
         End While
-        sub_s = str.Substring(start)
-        sub_s = sub_s.Trim
-        ns &= sub_s
-        Return ns
+        line = str.Substring(start)
+        line = line.Trim
+        result &= line
+        Return result
     End Function
     Sub setTokenizer(ByVal str As String)
         ' Empty input still adds one empty token; tokens pile up across calls.

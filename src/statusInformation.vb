@@ -229,23 +229,23 @@ Public Class StatusInformation
     End Sub
 
     Private Sub startTestButton_Info(ByVal sender As Object, ByVal e As System.EventArgs) Handles startTestButton.MouseHover
-        Dim str1 As String = Nothing
-        Dim str2 As String = Nothing
+        Dim str As String = Nothing
+        Dim deckName As String = Nothing
 
         ' SelectedIndex -1 means no subject is selected, so the button asks for a selection
         ' instead of naming a deck.
         If subjectListBox.SelectedIndex = -1 Then
-            str1 = "Select a subject to begin your test."
-            contentManagerStatusLabel.Text = str1
-            contentManagerToolTip.SetToolTip(startTestButton, str1)
+            str = "Select a subject to begin your test."
+            contentManagerStatusLabel.Text = str
+            contentManagerToolTip.SetToolTip(startTestButton, str)
         Else
             ' The subject list's order must match allDecks, because the selected position picks
             ' the deck whose name is shown. For example, with index 2 selected, the text reads
             ' "Begin a test of subject: " followed by allDecks(2).deckName.
-            str2 = ContentManager.allDecks(subjectListBox.SelectedIndex).deckName
-            str1 = "Begin a test of subject: " + str2
-            contentManagerStatusLabel.Text = str1
-            contentManagerToolTip.SetToolTip(startTestButton, str1)
+            deckName = ContentManager.allDecks(subjectListBox.SelectedIndex).deckName
+            str = "Begin a test of subject: " + deckName
+            contentManagerStatusLabel.Text = str
+            contentManagerToolTip.SetToolTip(startTestButton, str)
         End If
 
     End Sub
